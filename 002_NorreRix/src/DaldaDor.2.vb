@@ -10,10 +10,32 @@ Partial Public Class DaldaDor
     ''' </summary>
     Public Shared FIRST_RUN As Boolean
 #Region "Application Settings"
+    Public Class Global_Variables
+        Public Shared StatusString As String
+    End Class
 #End Region
+
 #End Region
 
 #Region "Private Sub Functions"
+    ''' <summary>
+    ''' The optimised set for the chosen connection type and PPPoE box.
+    ''' </summary>
+    Private Function S_Optimize(ByVal OptimizationMode As Integer) As GlobalSettings
+        Return Verify_Optimization(OptimizationMode, cbConnection.SelectedIndex, ckPPPoE.Checked)
+    End Function
+
+    ''' <summary>
+    ''' Every value -1, the adapters' too: SaveValue deletes each, which restores the Windows default.
+    ''' </summary>
+    Private Function S_WindowsDefaults() As GlobalSettings
+        Dim mySet As New GlobalSettings(-1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1)
+        For i As Integer = 0 To mySet.AdaptersNumber - 1
+            mySet.NetworkAdapters(i).AdapterSettings.Load_Values(-1, -1, -1)
+        Next
+        Return mySet
+    End Function
+
     ''' <summary>
     ''' Builds the settings for one connection type, optimization mode and PPPoE flag from fixed
     ''' tables. MTU sets MSS, and MSS times a per-mode segment count sets the window size.

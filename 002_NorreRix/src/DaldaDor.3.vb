@@ -10,6 +10,36 @@ Partial Public Class DaldaDor
 #End Region
 
 #Region "SUBS LOAD STARTUP SETTINGS, FILL & DISPLAY SETTINGS"
+    Private Sub DaldaDor_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        ProgramRegistryKey = "HKEY_CURRENT_USER\Software\GARNOVO Software\SCXP"
+        DEMO_KEY = "DEMO-KEY0-1234-0107"
+        Bandwidths_DialUp = New String() {"28.8", "33.6", "56", "128", "256"}
+        Bandwidths_LANCable = New String() {"256", "512", "768", "1024", "1500", "2000", "3000", "4000", "5000", "7000", "10000", "15000", "20000", "35000", "50000", "75000", "100000"}
+        Bandwidths_HighSpeed = Bandwidths_LANCable
+        ' The graph's bytes per second are divided by 1000, so this turns them into KiB/s.
+        kSpeed = 1000 / 1024
+        OrderURL = "http://www.vendor.example/order.htm"
+        hlp = New Help
+
+        Application_Settings_Load()
+        currentSet = New GlobalSettings
+        viewSet = CType(currentSet.Clone, GlobalSettings)
+        FillComboAdapters()
+        Display_Defaults()
+        AudioEfectsToolStripMenuItem.Checked = AudioEnabled
+        RunWizardAtStartupToolStripMenuItem.Checked = RunWizardAtStartUp
+    End Sub
+
+    ''' <summary>
+    ''' Rereads the registry into currentSet and shows it; viewSet gets a clone to edit.
+    ''' </summary>
+    Public Sub AnalyzeCurrentSettings()
+        currentSet = New GlobalSettings
+        viewSet = CType(currentSet.Clone, GlobalSettings)
+        UpdateUI()
+        lbInfo.Text = "Current settings analyzed."
+    End Sub
+
     ''' <summary>
     ''' Reads a text file of "Name = Value" lines into viewSet. Lines under "[General Settings]" go
     ''' to the global list. Each line starting with "{" opens an adapter section. Any exception,
@@ -170,7 +200,7 @@ Partial Public Class DaldaDor
 #Region "EXIT & SAVE SUBS"
 
     'cancels the optimization and the application settings, exits the program
-    Private Sub btExit_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btExit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btExit.Click, ExitToolStripMenuItem.Click
         ExitProgram()
     End Sub
 
@@ -193,7 +223,7 @@ Partial Public Class DaldaDor
 
 
     'saves the optimal settings to Registry/files
-    Private Sub btApplyChanges_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btApplyChanges_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btApplyChanges.Click
 
         If Me.UseActivationOnline = True And My.Computer.Network.IsAvailable = False Then
             Dim msg1 As New MsgError("Network connection not available", _
@@ -429,7 +459,7 @@ Partial Public Class DaldaDor
 
     End Sub
 
-    Private Sub comboAdapters_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub comboAdapters_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles comboAdapters.SelectedIndexChanged
         'the adapters have been changed
         Me.LastSelectedAdapter = Me.comboAdapters.SelectedIndex
         UpdateUI()

@@ -846,7 +846,7 @@ Partial Public Class DaldaDor
 
     End Sub
 
-    Private Sub DaldaDor_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DaldaDor_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Me.Refresh()
         Check_Activation()
     End Sub

@@ -259,7 +259,7 @@ Partial Class DaldaDor
         Me.grupInfo.Visible = True
     End Sub
 
-    Private Sub lnkUnlock_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnkUnlock_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkUnlock.LinkClicked
         lnkUnlock.Visible = False
         Cursor = Cursors.WaitCursor
         While Panel1.Height > 77
@@ -293,7 +293,7 @@ Partial Class DaldaDor
         Run_Wizard()
     End Sub
 
-    Private Sub btWizard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btWizard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btWizardDaldaDor.Click, btStartWizard.Click, DaldaDorWizardToolStripMenuItem.Click
         Run_Wizard()
     End Sub
 
@@ -318,7 +318,7 @@ Partial Class DaldaDor
         End If
     End Sub
 
-    Private Sub AudioEfectsToolStripMenuItem_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub AudioEfectsToolStripMenuItem_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AudioEfectsToolStripMenuItem.CheckedChanged
         If AudioEfectsToolStripMenuItem.Checked Then       ' Audio On
             AudioEfectsToolStripMenuItem.Text = "Audio Notify is On"
             AudioEfectsToolStripMenuItem.Image = My.Resources.Audio
@@ -332,7 +332,7 @@ Partial Class DaldaDor
         AudioEnabled = AudioEfectsToolStripMenuItem.Checked      ' show sound icon on the right
     End Sub
 
-    Private Sub RegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegisterToolStripMenuItem.Click
         If Activation = 2 Then                           ' if full version
             AboutDaldaDorToolStripMenuItem_Click(sender, e)
         Else                                                ' demo version
@@ -345,7 +345,7 @@ Partial Class DaldaDor
     End Sub
 
 
-    Private Sub cbConnection_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbConnection_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbConnection.SelectedIndexChanged
         LastSelectedConnectionType = cbConnection.SelectedIndex
         Select Case cbConnection.SelectedIndex
             Case 0
@@ -416,7 +416,7 @@ Partial Class DaldaDor
 
 #Region "XP"
 
-    Private Sub ckEdit_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ckEdit_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckEdit.CheckedChanged
         Dim IsEnabled As Boolean = ckEdit.Checked  ' Dumb but short
         txtMCPS.Enabled = IsEnabled
         txtMCPS10.Enabled = IsEnabled
@@ -441,7 +441,7 @@ Partial Class DaldaDor
         If Not Char.IsNumber(e.KeyChar) And Not Char.IsControl(e.KeyChar) Then e.Handled = True
     End Sub
 
-    Private Sub NumericValue_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtRWIN.Validating, txtTTL.Validating, txtKeepAliveTime.Validating, txtSessionKeepAlive.Validating
+    Private Sub NumericValue_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtRWIN.Validating, txtTTL.Validating, txtKeepAliveTime.Validating, txtSessionKeepAlive.Validating, txtMTU.Validating
         '' BASED ON PREVIOUS CTRLTYPE, MINIMUM no, MAXIMUM no, DEFAULT
         Dim theName As String = CType(sender, System.Windows.Forms.TextBox).Name
         Dim minimum, maximum, defaultVal As Double
@@ -508,9 +508,10 @@ Partial Class DaldaDor
         End If
     End Sub
 
-    Private Sub btnFindMTU_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFindMTU_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFindMTU.Click, btWizFindMTU.Click, FindBestMTUToolStripMenuItem.Click
         Hide()
-        Dim ftm As New FindMTU
+        Dim ftm As New FindRWIN
+
         ftm.ShowDialog()
         ftm.Dispose()
         Show()
@@ -520,7 +521,7 @@ Partial Class DaldaDor
 
 #Region "FILE"
 
-    Private Sub LoadSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LoadSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadSettingsToolStripMenuItem.Click
         Dim op As New OpenFileDialog
         op.Filter = "DaldaDor Settings Files (*.scs)|*.scs"
         op.InitialDirectory = Application.StartupPath
@@ -531,7 +532,7 @@ Partial Class DaldaDor
         If btApplyChanges.Enabled Then btApplyChanges.Flashing = True
     End Sub
 
-    Private Sub RestoreOriginalSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RestoreOriginalSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestoreOriginalSettingsToolStripMenuItem.Click
         Restore_Original_Settings()
     End Sub
 
@@ -545,13 +546,13 @@ Partial Class DaldaDor
         If btApplyChanges.Enabled Then btApplyChanges.Flashing = True
     End Sub
 
-    Private Sub RestoreWindowsDefaultToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RestoreWindowsDefaultToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestoreWindowsDefaultToolStripMenuItem.Click
         viewSet = S_WindowsDefaults()
         UpdateUI()
         If btApplyChanges.Enabled Then btApplyChanges.Flashing = True
     End Sub
 
-    Private Sub SaveCurrentSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveCurrentSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveCurrentSettingsToolStripMenuItem.Click
         Dim sa As New SaveFileDialog
         sa.AddExtension = True
         sa.Filter = "DaldaDor Settings Files (*.scs)|*.scs"
@@ -561,7 +562,7 @@ Partial Class DaldaDor
         sa.Dispose()
     End Sub
 
-    Private Sub ReloadCurrentSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReloadCurrentSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReloadCurrentSettingsToolStripMenuItem.Click
         '' VERY IMPORTANT  otherwise false positives would be found
         currentSet = New GlobalSettings
         viewSet = New GlobalSettings

@@ -103,7 +103,7 @@ Partial Public Class DaldaDor
         End Select
     End Sub
 
-    Private Sub ckPPPoE_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ckPPPoE_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckPPPoE.CheckedChanged
         ' Keeps the PPPoE flag in step with the check box. Nothing is sent to viewSet here.
         RunningPPPoE = ckPPPoE.Checked
     End Sub
@@ -112,7 +112,7 @@ Partial Public Class DaldaDor
     ''' Each test overwrites the previous one, so the mode follows whichever button is checked, from
     ''' 0 for Auto to 5.
     ''' </summary>
-    Private Sub rbOptimizationModes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbOpt5.CheckedChanged, rbOpt4.CheckedChanged, rbOpt3.CheckedChanged, rbOpt2.CheckedChanged
+    Private Sub rbOptimizationModes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbOpt5.CheckedChanged, rbOpt4.CheckedChanged, rbOpt3.CheckedChanged, rbOpt2.CheckedChanged, rbOpt1.CheckedChanged, rbOptAuto.CheckedChanged
 
         If rbOptAuto.Checked Then OptimizationMode = 0
         If rbOpt1.Checked Then OptimizationMode = 1
@@ -143,7 +143,7 @@ Partial Public Class DaldaDor
         Update_viewSet("MSS", MSSVal)
     End Sub
 
-    Private Sub rbMTU_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbMTUVal.CheckedChanged
+    Private Sub rbMTU_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbMTUVal.CheckedChanged, rbMTUAuto.CheckedChanged, rbMTUCustom.CheckedChanged
         Dim CustomMTU As Double
         Dim MSSVal As Double
         Dim MTUVal As Double
@@ -194,7 +194,7 @@ Partial Public Class DaldaDor
     ''' Empty text leaves the MTU and MSS settings as they are. Clearing the box is not the same as
     ''' choosing automatic.
     ''' </summary>
-    Private Sub txtMTU_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMTU_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMTU.Validated
         Dim CustomMTU As Double
         Dim MSSVal As Double
         Dim MTUVal As Double
@@ -257,7 +257,7 @@ Partial Public Class DaldaDor
         Update_viewSet("RWIN", RWINVal)
     End Sub
 
-    Private Sub cbRWINVal_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbRWINVal_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbRWINVal.SelectedIndexChanged
         Dim RWINVal As Double
         RWINVal = CType(cbRWINVal.SelectedItem, Double)
         If RWINVal > 0 Then
@@ -462,7 +462,7 @@ Partial Public Class DaldaDor
     ''' NumericUpDown.Value is Decimal, so it is converted to match Update_viewSet's Double
     ''' parameter.
     ''' </summary>
-    Private Sub numMaxDupAck_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub numMaxDupAck_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numMaxDupAck.ValueChanged
         Update_viewSet("MaxDupAck", Convert.ToDouble(numMaxDupAck.Value)) 'get the selected value
     End Sub
 
@@ -563,7 +563,7 @@ Partial Public Class DaldaDor
     ''' Checked sends 1. Unchecked sends -1, the same value the text handlers use for an empty
     ''' field, instead of 0.
     ''' </summary>
-    Private Sub ckDisableUserTOSSetting_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ckDisableUserTOSSetting_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckDisableUserTOSSetting.CheckedChanged
 
         Dim TOS_value As Double
         If ckDisableUserTOSSetting.Checked Then
@@ -578,7 +578,7 @@ Partial Public Class DaldaDor
     ''' <summary>
     ''' Checked maps to -2 and unchecked to 1, unlike the 1/0 pairs used by the other check boxes.
     ''' </summary>
-    Private Sub ckLANBrowseSpeed_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ckLANBrowseSpeed_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckLANBrowseSpeed.CheckedChanged
 
         Dim LANBrowse_value As Double
         If ckLANBrowseSpeed.Checked Then
@@ -594,7 +594,7 @@ Partial Public Class DaldaDor
     ''' Only digits and control characters such as Backspace reach the box. Every other key is
     ''' swallowed.
     ''' </summary>
-    Private Sub ExtraSettingsOnlyNumbers_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSizReqBuf.KeyPress
+    Private Sub ExtraSettingsOnlyNumbers_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSizReqBuf.KeyPress, txtMCPS.KeyPress, txtMCPS10.KeyPress, txtDefaultTOSVal.KeyPress, txtNonBestEffortLimit.KeyPress, txtPriorityL.KeyPress, txtPriorityH.KeyPress, txtPriorityD.KeyPress, txtPriorityN.KeyPress, txtBcastNQC.KeyPress, txtBcastQT.KeyPress, txtBcastCT.KeyPress, txtMaxNegativeCacheTtl.KeyPress, txtNegativeSOACacheTime.KeyPress, txtNetFailureCacheTime.KeyPress
         If Not Char.IsNumber(e.KeyChar) And Not Char.IsControl(e.KeyChar) Then
             e.Handled = True
         End If
@@ -603,7 +603,7 @@ Partial Public Class DaldaDor
     ''' <summary>
     ''' An empty box sends -1. The other text handlers below follow the same empty-means--1 rule.
     ''' </summary>
-    Private Sub txtMCPS_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMCPS_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMCPS.Validated
 
         Dim MCPS_True As Double
         If txtMCPS.Text = "" Then
@@ -615,7 +615,7 @@ Partial Public Class DaldaDor
 
     End Sub
 
-    Private Sub txtMCPS10_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMCPS10_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMCPS10.Validated
 
         Dim MCPS_True_10 As Double
         If txtMCPS10.Text = "" Then
@@ -627,7 +627,7 @@ Partial Public Class DaldaDor
 
     End Sub
 
-    Private Sub txtDefaultTOSVal_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtDefaultTOSVal_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDefaultTOSVal.Validated
 
         Dim TOS_value As Double
         If txtDefaultTOSVal.Text = "" Then
@@ -639,7 +639,7 @@ Partial Public Class DaldaDor
 
     End Sub
 
-    Private Sub txtNonBestEffortLimit_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtNonBestEffortLimit_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNonBestEffortLimit.Validated
 
         Dim NBEL_value As Double
         If txtNonBestEffortLimit.Text = "" Then
@@ -663,7 +663,7 @@ Partial Public Class DaldaDor
 
     End Sub
 
-    Private Sub txtPriorityL_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPriorityL_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPriorityL.Validated
 
         Dim Priority_value As Double
         If txtPriorityL.Text = "" Then
@@ -675,7 +675,7 @@ Partial Public Class DaldaDor
 
     End Sub
 
-    Private Sub txtPriorityH_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPriorityH_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPriorityH.Validated
 
         Dim Priority_value As Double
         If txtPriorityH.Text = "" Then
@@ -687,7 +687,7 @@ Partial Public Class DaldaDor
 
     End Sub
 
-    Private Sub txtPriorityD_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPriorityD_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPriorityD.Validated
 
         Dim Priority_value As Double
         If txtPriorityD.Text = "" Then
@@ -699,7 +699,7 @@ Partial Public Class DaldaDor
 
     End Sub
 
-    Private Sub txtPriorityN_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPriorityN_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPriorityN.Validated
 
         Dim Priority_value As Double
         If txtPriorityN.Text = "" Then
@@ -711,7 +711,7 @@ Partial Public Class DaldaDor
 
     End Sub
 
-    Private Sub txtBcastNQC_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtBcastNQC_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBcastNQC.Validated
 
         Dim BCAST_value As Double
         If txtBcastNQC.Text = "" Then
@@ -723,7 +723,7 @@ Partial Public Class DaldaDor
 
     End Sub
 
-    Private Sub txtBcastQT_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtBcastQT_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBcastQT.Validated
 
         Dim BCAST_value As Double
         If txtBcastQT.Text = "" Then
@@ -735,7 +735,7 @@ Partial Public Class DaldaDor
 
     End Sub
 
-    Private Sub txtBcastCT_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtBcastCT_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBcastCT.Validated
 
         Dim BCAST_value As Double
         If txtBcastCT.Text = "" Then
@@ -747,7 +747,7 @@ Partial Public Class DaldaDor
 
     End Sub
 
-    Private Sub txtMaxNegativeCacheTtl_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMaxNegativeCacheTtl_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMaxNegativeCacheTtl.Validated
 
         Dim BCAST_value As Double
         If txtMaxNegativeCacheTtl.Text = "" Then
@@ -759,7 +759,7 @@ Partial Public Class DaldaDor
 
     End Sub
 
-    Private Sub txtNegativeSOACacheTime_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtNegativeSOACacheTime_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNegativeSOACacheTime.Validated
 
         Dim BCAST_value As Double
         If txtNegativeSOACacheTime.Text = "" Then
@@ -771,7 +771,7 @@ Partial Public Class DaldaDor
 
     End Sub
 
-    Private Sub txtNetFailureCacheTime_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtNetFailureCacheTime_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNetFailureCacheTime.Validated
 
         Dim BCAST_value As Double
         If txtNetFailureCacheTime.Text = "" Then
@@ -787,7 +787,7 @@ Partial Public Class DaldaDor
     ''' The column under the pointer is found by adding column widths from the left. A click past
     ''' the last column leaves column 0.
     ''' </summary>
-    Private Sub lvSettings_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub lvSettings_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lvSettings.MouseClick
 
         If e.Button = Windows.Forms.MouseButtons.Left Or e.Button = Windows.Forms.MouseButtons.Right Then
 
@@ -829,11 +829,11 @@ Partial Public Class DaldaDor
     ''' Resets the cursor so the hand shown over a "details" cell does not persist after leaving the
     ''' list.
     ''' </summary>
-    Private Sub lvSettings_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lvSettings_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvSettings.MouseLeave
         Me.Cursor = Windows.Forms.Cursors.Default
     End Sub
 
-    Private Sub lvSettings_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub lvSettings_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lvSettings.MouseMove
         Dim LvItem As ListViewItem = lvSettings.GetItemAt(e.X, e.Y)
         If LvItem Is Nothing Then Exit Sub
         Dim Lvcolumn As Integer = 0

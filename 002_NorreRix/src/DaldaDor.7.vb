@@ -7,7 +7,7 @@ Partial Public Class DaldaDor
 
 
 #Region " ****   Help Menu     "
-    Private Sub ContentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ContentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContentsToolStripMenuItem.Click
         ShowHelp()
     End Sub
 
@@ -22,19 +22,19 @@ Partial Public Class DaldaDor
         hlp.Show()
         hlp.wb.Navigate(Application.StartupPath + "\help\Activate.htm")
     End Sub
-    Private Sub picHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub picHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picHelp.Click
         If Activation = 0 Then
             ShowHelpActivate()
         Else
             ShowHelp()
         End If
     End Sub
-    Private Sub VewCurrentSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub VewCurrentSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VewCurrentSettingsToolStripMenuItem.Click
         AnalyzeCurrentSettings()
     End Sub
 
 
-    Private Sub btRWINTool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btRWINTool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btRWINTool.Click, btWizRWIN.Click
         Hide()
         Dim fr As New FindRWIN
         fr.ShowDialog()
@@ -43,11 +43,11 @@ Partial Public Class DaldaDor
     End Sub
 
 
-    Private Sub btWizAnalyze_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btWizAnalyze_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btWizAnalyze.Click
         AnalyzeCurrentSettings()
     End Sub
 
-    Private Sub AboutDaldaDorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutDaldaDorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutDaldaDorToolStripMenuItem.Click
 
         Me.Hide()
         Dim frmAbout As New About
@@ -56,7 +56,7 @@ Partial Public Class DaldaDor
         Me.Show()
 
     End Sub
-    Private Sub RunWizardAtStartupToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RunWizardAtStartupToolStripMenuItem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RunWizardAtStartupToolStripMenuItem.CheckedChanged
         If RunWizardAtStartupToolStripMenuItem.Checked Then
             RunWizardAtStartupToolStripMenuItem.Image = My.Resources.checkbox_1
         Else
@@ -68,13 +68,13 @@ Partial Public Class DaldaDor
     Private Sub RunWizardAtStartupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
-    Private Sub CheckForToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckForToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForToolStripMenuItem.Click
         System.Diagnostics.Process.Start("http://www.vendor.example/download.htm")
     End Sub
-    Private Sub DaldaDorHomePageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DaldaDorHomePageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PurchaseActivationKeyToolStripMenuItem.Click
         System.Diagnostics.Process.Start(OrderURL)
     End Sub
-    Private Sub ActivateFullVersionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ActivateFullVersionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActivateFullVersionToolStripMenuItem.Click
         Dim uact As New Unlock
         uact.CenterMe()
         uact.ShowDialog()
@@ -83,11 +83,13 @@ Partial Public Class DaldaDor
 #End Region
 
 #Region "    New Perf Meter"
-    Private Sub btActivationExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btActivationExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btActivationExit.Click
         Application.Exit()
     End Sub
     Public Shared email As String
-    Private Sub btActivationOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Shared key As String
+
+    Private Sub btActivationOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btActivationOK.Click
 
 
         txtEmail.Text = txtEmail.Text.Trim(" ")
@@ -142,7 +144,7 @@ Partial Public Class DaldaDor
 
     End Sub
 
-    Private Sub statusLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub statusLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles statusLabel.Click
         If Activation = 1 Then
             Dim ufullversion As New Unlock()
             ufullversion.CenterMe()
@@ -151,7 +153,7 @@ Partial Public Class DaldaDor
         End If
 
     End Sub
-    Private Sub lnkGetDemoKey_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnkGetDemoKey_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkGetDemoKey.LinkClicked
         If DigitalRiver Then
             txtKey.Text = DEMO_KEY
             txtKey.ForeColor = Color.Green
@@ -161,7 +163,7 @@ Partial Public Class DaldaDor
             btActivationOK.Flashing = True
         End If
     End Sub
-    Private Sub lnkPurchaseKey_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnkPurchaseKey_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkPurchaseKey.LinkClicked
         System.Diagnostics.Process.Start(OrderURL)
     End Sub
 
@@ -189,16 +191,16 @@ Partial Public Class DaldaDor
         Return strBuyUrl
     End Function
 
-    Private Sub btAnalyze_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btAnalyze_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btAnalyze.Click
         AnalyzeCurrentSettings()
     End Sub
 
-    Private Sub txtKey_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtKey_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtKey.TextChanged
         btActivationOK.Enabled = True
     End Sub
 
 
-    Private Sub lbInfo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lbInfo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbInfo.TextChanged
         MyPanelInfo.Title = lbInfo.Text
     End Sub
 
@@ -228,7 +230,7 @@ Partial Public Class DaldaDor
     End Function
 
 
-    Private Sub btTestSpeed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btTestSpeed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btTestSpeed.Click
         Dim NameINet As String
         NameINet = GetNameOfActiveInterface()
         If NameINet = "" Then
@@ -282,11 +284,11 @@ Partial Public Class DaldaDor
 
     End Sub
 
-    Private Sub graphTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub graphTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles graphTimer.Tick
         v = CInt(graphPC.NextValue() / 1000.0F * kSpeed)
         ScGraph1.NewValue(v)
     End Sub
-    Private Sub demoTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub demoTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles demoTimer.Tick
         kb = 100 * Rnd(100) + 5
         kb2 = kb * 1.3
         If kb2 < ScGraphDemo1.MaxValue Then
@@ -303,18 +305,18 @@ Partial Public Class DaldaDor
         ScGraphDemo2.NewValue(kb2)
     End Sub
 
-    Private Sub MyPictureBoxFlash1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MyPictureBoxFlash1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyPictureBoxFlash1.Click
         groupTestSpeed.Visible = False
         grupInfo.Visible = True
     End Sub
 
-    Private Sub MyPictureBoxFlash2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MyPictureBoxFlash2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyPictureBoxFlash2.Click
         groupTestSpeed.Visible = True
         grupInfo.Visible = False
     End Sub
 
 
-    Private Sub activTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub activTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles activTimer.Tick
         Check_Activation_Online()
     End Sub
 #End Region

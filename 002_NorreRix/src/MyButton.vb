@@ -179,7 +179,17 @@ Public Class MyButton
 
     End Sub
 
+    ''' <summary>
+    ''' The face and the text follow the size; the shadow text sits one pixel down and right.
+    ''' </summary>
+    Protected Overrides Sub OnResize(ByVal e As EventArgs)
+        MyBase.OnResize(e)
+        mRect = New Rectangle(0, 0, Me.Width, Me.Height)
+        mRectShadow = New Rectangle(1, 1, Me.Width, Me.Height)
+    End Sub
+
     Protected Overrides Sub OnMouseEnter(ByVal e As EventArgs)
+
         MyBase.OnMouseEnter(e)
         isHover = True
         Me.Invalidate()
