@@ -78,9 +78,74 @@ Module UI
         Registry.CurrentUser.DeleteSubKeyTree("Software", False)
         Registry.LocalMachine.DeleteSubKeyTree("SYSTEM", False)
         Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE", False)
+        ' The keys that every Windows has, with none of the tuning values in them.
+        For Each key As String In {"Tcpip\Parameters", "Tcpip\ServiceProvider", "Dnscache\Parameters", "NetBT\Parameters", "LanmanServer\Parameters"}
+            Registry.LocalMachine.CreateSubKey("SYSTEM\CurrentControlSet\Services\" & key).Close()
+        Next
+        Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Internet Settings").Close()
+        IO.File.Delete(IO.Path.Combine(Application.StartupPath, "OriginalSettings.scs"))
     End Sub
 
+    Public Const Tcpip As String = "HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\Tcpip\Parameters"
+
+    ''' <summary>
+    ''' Raises a control's event as the control itself does, through its protected On method.
+    ''' </summary>
+    Sub Fire(ByVal target As Object, ByVal eventName As String, ByVal args As EventArgs)
+        target.GetType.GetMethod("On" & eventName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {args.GetType}, Nothing).Invoke(target, {args})
+    End Sub
+
+    Function Controls(ByVal parent As Control) As IEnumerable(Of Control)
+        Dim all As New List(Of Control)
+        For Each c As Control In parent.Controls
+            all.Add(c)
+            all.AddRange(Controls(c))
+        Next
+        Return all
+    End Function
+
+    ''' <summary>
+    ''' Answers a file dialog: types the path and clicks its Open or Save button.
+    ''' </summary>
+    Function FileAnswer(ByVal path As String) As Func(Of Form, Boolean)
+        Return Function(f As Form)
+                   Dim name = Controls(f).OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                   If name Is Nothing Then Return False
+                   name.Text = path
+                   Controls(f).OfType(Of Button).First(Function(b) b.Text.Contains("Open") Or b.Text.Contains("Save")).PerformClick()
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>
+    ''' Starts the trial with the program's own demo key, answering the first-run box.
+    ''' </summary>
+    Function StartTrial() As NorreRix.DaldaDor
+        Dim f = StartMain()
+        f.txtEmail.Text = "user@example.com"
+        Answering(Sub() f.btActivationOK.PerformClick())
+        Return f
+    End Function
+
+
     Public Const ProgramKey As String = "HKEY_CURRENT_USER\Software\GARNOVO Software\SCXP"
+
+    ''' <summary>
+    ''' The processes whose command line names the program.
+    ''' </summary>
+    Function Programs(ByVal exe As String) As IEnumerable(Of Process)
+        Dim found As New List(Of Process)
+        For Each dir As String In IO.Directory.GetDirectories("/proc")
+            Dim pid As Integer
+            If Not Integer.TryParse(IO.Path.GetFileName(dir), pid) OrElse pid = Process.GetCurrentProcess.Id Then Continue For
+            Try
+                If IO.File.ReadAllText(dir & "/cmdline").Contains(exe) Then found.Add(Process.GetProcessById(pid))
+            Catch
+            End Try
+        Next
+        Return found
+    End Function
+
 
     ''' <summary>
     ''' Shows the main form as the program does: Load, then Shown (Check_Activation).
@@ -88,8 +153,8 @@ Module UI
     Function StartMain() As NorreRix.DaldaDor
         Dim f As NorreRix.DaldaDor = NorreRix.My.MyProject.Forms.DaldaDor
         Answering(Sub() f.Show())
-        Console.WriteLine(String.Join(" | ", Seen))
         Return f
+
 
     End Function
 End Module

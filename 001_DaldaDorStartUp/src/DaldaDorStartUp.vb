@@ -71,7 +71,8 @@ Public Class DaldaDorStartUp
         ElseIf (Activation = 1) Then
             'SET TIME TRAIL SECTION
             tpd = 10 - (DateTime.Now - New DateTime(LastSetI)).Days
-            ly = (DateTime.Now - New DateTime(LastSetT)).Seconds
+            ly = (DateTime.Now - New DateTime(LastSetT)).TotalSeconds
+
 
             If ((tpd > 0) And (tpd < 11) And (ly > 0)) Then
                 StatusString = "DEMO / EVALUATION VERSION " & vbCrLf & "(" & tpd.ToString & " days left for trial)"
