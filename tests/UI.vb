@@ -22,7 +22,7 @@ Module UI
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
-        Assert.True(t.Join(180000), "the test's UI thread did not finish")
+        Assert.True(t.Join(20000), "the test's UI thread did not finish")
         If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(err).Throw()
     End Sub
 
@@ -50,16 +50,21 @@ Module UI
                                     Dim title As String = f.Text
                                     If TypeOf f Is NorreRix.MsgInfo Then title = CType(f, NorreRix.MsgInfo).Title.Text
                                     If TypeOf f Is NorreRix.Report Then title = CType(f, NorreRix.Report).Title.Text
-                                    Seen.Add(f.GetType.Name & ": " & title)
-                                    If answer IsNot Nothing AndAlso answer(f) Then Continue For
-                                    If TypeOf f Is NorreRix.MsgInfo Then
-                                        CType(f, NorreRix.MsgInfo).Button.PerformClick()
-                                    ElseIf TypeOf f Is NorreRix.Report Then
-                                        CType(f, NorreRix.Report).btOK.PerformClick()
-                                    Else
-                                        f.Close()
-                                    End If
+                                    Seen.Add(f.GetType.Name & ": " & title) : Console.WriteLine("DBG " & f.GetType.Name & ": " & title & If(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f), "").ToString)
+                                    ' Answered from the box's own loop, so that a box it opens in turn is answered too.
+                                    Dim box As Form = f
+                                    f.BeginInvoke(Sub()
+                                                      If answer IsNot Nothing AndAlso answer(box) Then Return
+                                                      If TypeOf box Is NorreRix.MsgInfo Then
+                                                          CType(box, NorreRix.MsgInfo).Button.PerformClick()
+                                                      ElseIf TypeOf box Is NorreRix.Report Then
+                                                          CType(box, NorreRix.Report).btOK.PerformClick()
+                                                      Else
+                                                          box.Close()
+                                                      End If
+                                                  End Sub)
                                 Next
+
                             End Sub
         tm.Start()
         Try

@@ -766,7 +766,7 @@ Partial Public Class DaldaDor
                 RegValue = DirectCast(mySet.Return_Settings(i), RegSet).GetValue
                 ' Values are stored as REG_SZ text of the Double, so a reader has to parse them
                 ' rather than read a DWORD.
-                My.Computer.Registry.SetValue(ProgramRegistryKey & "\" & RegistryKeyNameTarget, RegName, RegValue, RegistryValueKind.String)
+                My.Computer.Registry.SetValue(ProgramRegistryKey & "\" & RegistryKeyNameTarget, RegName, CStr(RegValue), RegistryValueKind.String)
             Next
             If AllAdapters Then
                 If Not mySet.NetworkAdapters Is Nothing Then
@@ -778,7 +778,7 @@ Partial Public Class DaldaDor
                         For j As Integer = 0 To myAdapterSet.Return_Settings.Count - 1
                             RegName = DirectCast(myAdapterSet.Return_Settings(j), RegSet).GetName
                             RegValue = DirectCast(myAdapterSet.Return_Settings(j), RegSet).GetValue
-                            My.Computer.Registry.SetValue(ProgramRegistryKey & "\" & RegistryKeyNameTarget & "\" & AdapterGuid, RegName, RegValue, RegistryValueKind.String)
+                            My.Computer.Registry.SetValue(ProgramRegistryKey & "\" & RegistryKeyNameTarget & "\" & AdapterGuid, RegName, CStr(RegValue), RegistryValueKind.String)
                         Next
                     Next
                 End If
@@ -791,7 +791,7 @@ Partial Public Class DaldaDor
                     For j As Integer = 0 To myAdapterSet.Return_Settings.Count - 1
                         RegName = DirectCast(myAdapterSet.Return_Settings(j), RegSet).GetName
                         RegValue = DirectCast(myAdapterSet.Return_Settings(j), RegSet).GetValue
-                        My.Computer.Registry.SetValue(ProgramRegistryKey & "\" & RegistryKeyNameTarget & "\" & AdapterGuid, RegName, RegValue, RegistryValueKind.String)
+                        My.Computer.Registry.SetValue(ProgramRegistryKey & "\" & RegistryKeyNameTarget & "\" & AdapterGuid, RegName, CStr(RegValue), RegistryValueKind.String)
                     Next
                 End If
             End If

@@ -129,18 +129,18 @@ Public Class RegSet
             If RootKey = "HKEY_CURRENT_USER" Then reg = Registry.CurrentUser
             Select Case Value
                 Case -2
-                    ' Registry.GetValue returns Nothing only when the key itself is missing, so
-                    ' this tests whether the key exists.
-                    If (My.Computer.Registry.GetValue(RootKey & "\" & Path, "", -5) IsNot Nothing) Then
+                    ' OpenSubKey gives Nothing when the key is missing (Mono's Registry.GetValue
+                    ' returns the default there, where Windows' returns Nothing).
+                    If (reg.OpenSubKey(Path, False) IsNot Nothing) Then
                         reg.DeleteSubKeyTree(Path)
                     End If
                 Case -1
                     If NickName = "LAN Browsing" Then
-                        If (My.Computer.Registry.GetValue(RootKey & "\" & Path, "", -5) IsNot Nothing) Then
+                        If (reg.OpenSubKey(Path, False) IsNot Nothing) Then
                             reg.DeleteSubKeyTree(Path)
                         End If
                     Else
-                        If (My.Computer.Registry.GetValue(RootKey & "\" & Path, Name, -5) IsNot Nothing) Then
+                        If (reg.OpenSubKey(Path, False) IsNot Nothing) Then
                             reg.OpenSubKey(Path, True).DeleteValue(Name, False)
                         End If
                     End If
