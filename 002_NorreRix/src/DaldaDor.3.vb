@@ -421,9 +421,9 @@ Partial Public Class DaldaDor
         End If
 
 
-        ' The demo arguments here (7 and 2) are separate from the report's red marking. That
-        ' marking is computed on its own in Show_Settings_in_Report as global index > 7 and
-        ' adapter index Mod 3 = 2.
+        ' The demo saves the first 7 global settings and the first 2 of each adapter, the rows that
+        ' Show_Settings_in_Report leaves unmarked (global index > 6 and adapter index Mod 3 = 2
+        ' are red).
         If Me.Activation = 2 Then
             viewSet.Save_Settings()
         Else
@@ -699,8 +699,8 @@ Partial Public Class DaldaDor
             If valueNew = -1 Then settingItem.SubItems.Add(" - ")
             If valueNew >= 0 Then settingItem.SubItems.Add(CStr(valueNew))
 
-            ' In demo mode, global settings from index 8 onward are marked as not saved.
-            If (index > 7) And (isFullVersion = False) Then
+            ' In demo mode, global settings from index 7 onward are marked as not saved.
+            If (index > 6) And (isFullVersion = False) Then
                 settingItem.ImageIndex = 1
                 settingItem.ForeColor = Color.Red
                 settingItem.SubItems.Add("NOT SAVED IN DEMO VERSION")
