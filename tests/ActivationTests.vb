@@ -56,7 +56,7 @@ Public Class ActivationTests
                    Registry.SetValue(Tcpip, "DefaultTTL", 64)
                    StartTrial()
                    Assert.Equal("64", Registry.GetValue(ProgramKey & "\OriginalSettings", "DefaultTTL", Nothing))
-                   Dim file As String = IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "OriginalSettings.scs"))
+                   Dim file As String = IO.File.ReadAllText(OriginalFile)
                    Assert.StartsWith("[General Settings]", file)
                    Assert.Contains("DefaultTTL = 64", file)
                    Assert.Equal(0, Registry.GetValue(ProgramKey, "1st", Nothing))

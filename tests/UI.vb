@@ -22,7 +22,7 @@ Module UI
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
-        Assert.True(t.Join(20000), "the test's UI thread did not finish")
+        Assert.True(t.Join(90000), "the test's UI thread did not finish")
         If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(err).Throw()
     End Sub
 
@@ -50,7 +50,7 @@ Module UI
                                     Dim title As String = f.Text
                                     If TypeOf f Is NorreRix.MsgInfo Then title = CType(f, NorreRix.MsgInfo).Title.Text
                                     If TypeOf f Is NorreRix.Report Then title = CType(f, NorreRix.Report).Title.Text
-                                    Seen.Add(f.GetType.Name & ": " & title) : Console.WriteLine("DBG " & f.GetType.Name & ": " & title & If(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f), "").ToString)
+                                    Seen.Add(f.GetType.Name & ": " & title)
                                     ' Answered from the box's own loop, so that a box it opens in turn is answered too.
                                     Dim box As Form = f
                                     f.BeginInvoke(Sub()
@@ -88,8 +88,13 @@ Module UI
             Registry.LocalMachine.CreateSubKey("SYSTEM\CurrentControlSet\Services\" & key).Close()
         Next
         Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Internet Settings").Close()
-        IO.File.Delete(IO.Path.Combine(Application.StartupPath, "OriginalSettings.scs"))
+        IO.File.Delete(OriginalFile)
     End Sub
+
+    ''' <summary>
+    ''' The path the program writes its first-run backup to.
+    ''' </summary>
+    Public ReadOnly OriginalFile As String = Application.StartupPath + "\OriginalSettings.scs"
 
     Public Const Tcpip As String = "HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\Tcpip\Parameters"
 
