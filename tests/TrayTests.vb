@@ -18,6 +18,7 @@ Public Class TrayTests
                    Dim f = StartTray()
                    Assert.False(f.Visible)
                    Assert.Equal("RUNNING NOT ACTIVATED", f.NotifyIcon.BalloonTipText)
+                   f.Dispose()
                End Sub)
     End Sub
 
@@ -31,6 +32,7 @@ Public Class TrayTests
                    Registry.SetValue(ProgramKey, "LastSetT", Date.Now.AddHours(-1).Ticks)
                    Dim f = StartTray()
                    Assert.Equal("RUNNING DEMO / EVALUATION VERSION " & vbCrLf & "(10 days left for trial)", f.NotifyIcon.BalloonTipText)
+                   f.Dispose()
                End Sub)
     End Sub
 
@@ -51,6 +53,7 @@ Public Class TrayTests
                    f.ExitToolStripMenuItem.PerformClick()
                    Pump()
                    Assert.False(f.NotifyIcon.Visible)
+                   f.Dispose()
                End Sub)
     End Sub
 End Class
