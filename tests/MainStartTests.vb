@@ -9,14 +9,11 @@ Public Class MainStartTests
                    Dim mainShown As Boolean
                    Dim message As String = ""
                    ' Once the main window is up, an error reaches Windows Forms as an unhandled one does.
-
                    Dim fault As New System.Windows.Forms.Timer With {.Interval = 4000}
                    AddHandler fault.Tick, Sub()
                                               fault.Stop()
                                               mainShown = NorreRix.My.MyProject.Forms.DaldaDor.Visible
                                               Application.OnThreadException(New InvalidOperationException("fault in a handler"))
-
-
                                           End Sub
                    fault.Start()
                    Answering(Sub() app.Run(New String() {}),

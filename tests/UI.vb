@@ -64,7 +64,6 @@ Module UI
                                                       End If
                                                   End Sub)
                                 Next
-
                             End Sub
         tm.Start()
         Try

@@ -73,7 +73,6 @@ Public Class DaldaDorStartUp
             tpd = 10 - (DateTime.Now - New DateTime(LastSetI)).Days
             ly = (DateTime.Now - New DateTime(LastSetT)).TotalSeconds
 
-
             If ((tpd > 0) And (tpd < 11) And (ly > 0)) Then
                 StatusString = "DEMO / EVALUATION VERSION " & vbCrLf & "(" & tpd.ToString & " days left for trial)"
 

@@ -14,7 +14,6 @@ Partial Public Class DaldaDor
         Public Shared StatusString As String
     End Class
 #End Region
-
 #End Region
 
 #Region "Private Sub Functions"

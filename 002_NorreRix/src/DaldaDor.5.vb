@@ -511,7 +511,6 @@ Partial Class DaldaDor
     Private Sub btnFindMTU_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFindMTU.Click, btWizFindMTU.Click, FindBestMTUToolStripMenuItem.Click
         Hide()
         Dim ftm As New FindRWIN
-
         ftm.ShowDialog()
         ftm.Dispose()
         Show()

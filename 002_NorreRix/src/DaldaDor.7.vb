@@ -88,7 +88,6 @@ Partial Public Class DaldaDor
     End Sub
     Public Shared email As String
     Public Shared key As String
-
     Private Sub btActivationOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btActivationOK.Click
 
 

@@ -151,9 +151,9 @@ Public Class GlobalSettings
     Public Function Save_Settings_Demo(ByVal howMany As Integer) As Boolean
         Dim t = False
         Try
-            Dim i As Integer
-            For i = 0 To howMany - 1
-                Return_Settings(i).SaveValue(Return_Settings(i).GetValue)
+            Dim settings As ArrayList = Return_Settings()
+            For i As Integer = 0 To howMany - 1
+                settings(i).SaveValue(settings(i).GetValue)
             Next
             t = True
         Catch ex As Exception

@@ -189,7 +189,6 @@ Public Class MyButton
     End Sub
 
     Protected Overrides Sub OnMouseEnter(ByVal e As EventArgs)
-
         MyBase.OnMouseEnter(e)
         isHover = True
         Me.Invalidate()
