@@ -134,6 +134,9 @@ Public Class SettingsTests
                    Answering(Sub() Fire(f.txtMTU, "Validating", New ComponentModel.CancelEventArgs))
                    Assert.Equal({"MsgError: ERROR: Value out of range!"}, Seen)
                    Assert.Equal("1500", f.txtMTU.Text)
+                   Dim letter As New KeyPressEventArgs("x"c)
+                   Fire(f.txtMTU, "KeyPress", letter)
+                   Assert.True(letter.Handled)
                    f.txtMTU.Text = "1400"
                    Fire(f.txtMTU, "Validated", EventArgs.Empty)
                    Assert.Equal("1360", f.txtMSS.Text)
@@ -194,8 +197,13 @@ Public Class SettingsTests
                    Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "saved.scs")
                    IO.File.Delete(file)
                    f.viewSet.MaxConnectionsPerServer.SetValue(8)
+                   ' With the first adapter chosen, the MTU box shows that adapter's own MTU.
+                   f.comboAdapters.SelectedIndex = 2
+                   Dim mtu As RegSet = f.viewSet.NetworkAdapters(0).AdapterSettings.MTU
+                   mtu.SetValue(1400)
                    Answering(Sub() f.SaveCurrentSettingsToolStripMenuItem.PerformClick(), FileAnswer(file))
                    Assert.Contains("MaxConnectionsPerServer = 8", IO.File.ReadAllText(file))
+                   mtu.SetValue(1500)
 
                    f.RestoreWindowsDefaultToolStripMenuItem.PerformClick()
                    Assert.Equal(-1.0, f.viewSet.MaxConnectionsPerServer.GetValue)
@@ -205,6 +213,7 @@ Public Class SettingsTests
                    Answering(Sub() f.LoadSettingsToolStripMenuItem.PerformClick(), FileAnswer(file))
                    Assert.Equal(8.0, f.viewSet.MaxConnectionsPerServer.GetValue)
                    Assert.Equal(64.0, f.viewSet.DefaultTTL.GetValue)
+                   Assert.Equal(1400.0, f.viewSet.NetworkAdapters(0).AdapterSettings.MTU.GetValue)
 
                    f.ReloadCurrentSettingsToolStripMenuItem.PerformClick()
                    Assert.Equal(-1.0, f.viewSet.MaxConnectionsPerServer.GetValue)

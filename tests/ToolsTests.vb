@@ -35,24 +35,35 @@ Public Class ToolsTests
         UI.Run(Sub()
                    ClearRegistry()
                    Dim f = StartTrial()
-                   Dim lines As New List(Of String)
+                   Dim lines As New List(Of String), failed As New List(Of String)
+                   Dim panelLeft As Integer
                    Answering(Sub() f.FindBestMTUToolStripMenuItem.PerformClick(),
                              Function(box As Form)
                                  If Not TypeOf box Is FindRWIN Then Return False
                                  Dim tool = CType(box, FindRWIN)
-                                 Fire(tool.PictureBox2, "Click", EventArgs.Empty)
+                                 tool.btRWIN.PerformClick()
+                                 panelLeft = tool.PanelRTT.Left
                                  ' This machine stands in for the far host.
                                  tool.cbTestHost.Items.Add("localhost")
                                  tool.cbTestHost.SelectedItem = "localhost"
                                  tool.btRTT.PerformClick()
                                  lines.AddRange(tool.lstOutput.Items.Cast(Of String))
+                                 ' A host that cannot be resolved fails every ping by exception.
+                                 tool.lstOutput.Items.Clear()
+                                 tool.cbTestHost.Items.Add("nosuch.invalid")
+                                 tool.cbTestHost.SelectedItem = "nosuch.invalid"
+                                 tool.btRTT.PerformClick()
+                                 failed.AddRange(tool.lstOutput.Items.Cast(Of String))
                                  tool.btCancel.PerformClick()
                                  Return True
                              End Function)
                    Assert.Single(Seen)
+                   Assert.Equal(4, panelLeft)
                    Assert.Matches("^Testing MTU = 1500\.\.\. \d+$", lines(0))
                    Assert.Equal(12, lines.Count)
                    Assert.StartsWith("Testing MTU = 1510... ", lines(11))
+                   Assert.Equal("Testing MTU = 1500... FRAGMENTED", failed(0))
+                   Assert.StartsWith("BEST MTU = ", failed.Last)
                End Sub)
     End Sub
 
@@ -122,6 +133,15 @@ Public Class ToolsTests
                    Assert.Equal(-1, Registry.GetValue(ProgramKey, "AudioEnabled", Nothing))
                    Assert.Equal(-1, Registry.GetValue(ProgramKey, "RunWizardAtStartUp", Nothing))
                    Assert.NotNull(Registry.GetValue(ProgramKey, "LastSetT", Nothing))
+
+                   ' The next start runs the wizard once and comes back to the main window.
+                   f = NorreRix.My.MyProject.Forms.DaldaDor
+                   Answering(Sub()
+                                 f.Show()
+                                 Pump(1500)
+                             End Sub)
+                   Assert.Equal(1, Seen.Where(Function(s) s.StartsWith("Wizard")).Count)
+                   Assert.True(f.Visible)
                End Sub)
     End Sub
 End Class

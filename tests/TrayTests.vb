@@ -49,6 +49,8 @@ Public Class TrayTests
                        Pump(100)
                    Next
                    Assert.NotNull(started)
+                   ' It comes up: it is still running a few seconds later.
+                   Assert.False(started.WaitForExit(5000))
                    started.Kill()
                    f.ExitToolStripMenuItem.PerformClick()
                    Pump()

@@ -20,6 +20,7 @@ Module UI
                                     Next
                                 End Try
                             End Sub)
+        t.IsBackground = True
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
         Assert.True(t.Join(90000), "the test's UI thread did not finish")

@@ -29,7 +29,7 @@ Public Class DaldaDorStartUp
     End Sub
 
     Private Sub ShowDaldaDorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowDaldaDorToolStripMenuItem.Click
-        Process.Start(Application.StartupPath & "\NorreRix.exe")
+        Process.Start(System.IO.Path.Combine(Application.StartupPath, "NorreRix.exe"))
     End Sub
 
     Private Sub DaldaDorStartUp_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
@@ -79,7 +79,7 @@ Public Class DaldaDorStartUp
             Else
                 StatusString = "DEMO / EVALUATION VERSION" & vbCrLf & "( TRIAL PERIOD EXPIRED )"
                 Activation = 0
-                Process.Start(Application.StartupPath & "\NorreRix.exe")
+                Process.Start(System.IO.Path.Combine(Application.StartupPath, "NorreRix.exe"))
                 Exit Sub
             End If
         ElseIf (Activation = 2) Then

@@ -3,7 +3,7 @@ Imports System.Net.Sockets
 
 ''' <summary>
 ''' The machine's network adapters, loopback left out. NetCfgId is the interface's Id: the adapter's
-''' {GUID} on Windows, the interface name under Mono.
+''' {GUID} on Windows, the interface name in braces under Mono ({eth0}).
 ''' </summary>
 Module AdaptersInfo
 
@@ -18,7 +18,7 @@ Module AdaptersInfo
                         Exit For
                     End If
                 Next
-                adapters.Add(New NetworkAdapter(nic.Name, nic.Description, nic.Id, "", IPAddress, (nic.Speed / 1000000).ToString & " Mbps"))
+                adapters.Add(New NetworkAdapter(nic.Name, nic.Description, If(nic.Id.StartsWith("{"), nic.Id, "{" & nic.Id & "}"), "", IPAddress, (nic.Speed / 1000000).ToString & " Mbps"))
             End If
         Next
         If adapters.Count = 0 Then Return Nothing

@@ -847,6 +847,7 @@ Partial Public Class DaldaDor
     End Sub
 
     Private Sub DaldaDor_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        RemoveHandler Me.Shown, AddressOf DaldaDor_Shown
         Me.Refresh()
         Check_Activation()
     End Sub

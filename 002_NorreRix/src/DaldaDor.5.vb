@@ -437,7 +437,7 @@ Partial Class DaldaDor
 
 #End Region
 
-    Private Sub GlobalSettings_OnlyNumbers_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtRWIN.KeyPress, txtTTL.KeyPress, txtKeepAliveTime.KeyPress, txtSessionKeepAlive.KeyPress
+    Private Sub GlobalSettings_OnlyNumbers_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtRWIN.KeyPress, txtTTL.KeyPress, txtKeepAliveTime.KeyPress, txtSessionKeepAlive.KeyPress, txtMTU.KeyPress
         If Not Char.IsNumber(e.KeyChar) And Not Char.IsControl(e.KeyChar) Then e.Handled = True
     End Sub
 

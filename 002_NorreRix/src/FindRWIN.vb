@@ -81,6 +81,7 @@ Public Class FindRWIN
                     Return "FRAGMENTED"
                 End If
             Catch ex As Exception
+                Return "FRAGMENTED"
             End Try
 
         Else
@@ -179,7 +180,7 @@ Public Class FindRWIN
         lbSubtitle.Text = "To find RTT you must be connected to the internet." & vbCrLf & "Click Calculate RWIN to begin."
     End Sub
 
-    Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
+    Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click, btRWIN.Click
         ' At Left 404 the panel sits outside the 410-wide client area, so this toggles it between
         ' hidden and shown at 4.
         If PanelRTT.Left < 404 Then
