@@ -135,11 +135,7 @@ Public Class ToolsTests
                    Assert.NotNull(Registry.GetValue(ProgramKey, "LastSetT", Nothing))
 
                    ' The next start runs the wizard once and comes back to the main window.
-                   f = NorreRix.My.MyProject.Forms.DaldaDor
-                   Answering(Sub()
-                                 f.Show()
-                                 Pump(1500)
-                             End Sub)
+                   f = StartMain()
                    Assert.Equal(1, Seen.Where(Function(s) s.StartsWith("Wizard")).Count)
                    Assert.True(f.Visible)
                End Sub)
