@@ -128,6 +128,10 @@ Public Class SettingsTests
                    Answering(Sub() Fire(f.txtTTL, "Validating", New ComponentModel.CancelEventArgs))
                    Assert.Equal({"MsgError: ERROR: Empty value!"}, Seen)
                    Assert.Equal("128", f.txtTTL.Text)
+                   f.txtRWIN.Text = "12abc"
+                   Answering(Sub() Fire(f.txtRWIN, "Validating", New ComponentModel.CancelEventArgs))
+                   Assert.Equal({"MsgError: ERROR: Empty value!"}, Seen)
+                   Assert.Equal("17520", f.txtRWIN.Text)
 
                    f.rbMTUCustom.Checked = True
                    f.txtMTU.Text = "2000"
@@ -142,6 +146,11 @@ Public Class SettingsTests
                    Assert.Equal("1360", f.txtMSS.Text)
                    Assert.Equal(1360.0, f.viewSet.TcpRecvSegmentSize.GetValue)
                    Assert.Equal(1400.0, f.viewSet.InternetMTU.GetValue)
+                   ' Focus moves to the button first, as with a click.
+                   f.rbMTUAuto.Select()
+                   f.rbMTUAuto.Checked = True
+                   Assert.False(f.txtMTU.Enabled)
+                   Assert.Equal(-1.0, f.viewSet.InternetMTU.GetValue)
 
                    f.rbRWINVal.Checked = True
                    f.cbRWINVal.SelectedItem = "64240"

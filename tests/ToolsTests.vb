@@ -48,8 +48,10 @@ Public Class ToolsTests
                                  tool.cbTestHost.SelectedItem = "localhost"
                                  tool.btRTT.PerformClick()
                                  lines.AddRange(tool.lstOutput.Items.Cast(Of String))
-                                 ' A host that cannot be resolved fails every ping by exception.
+                                 ' A host that cannot be resolved fails every ping by exception;
+                                 ' an empty timeout box takes the default.
                                  tool.lstOutput.Items.Clear()
+                                 tool.txtTimeout.Text = ""
                                  tool.cbTestHost.Items.Add("nosuch.invalid")
                                  tool.cbTestHost.SelectedItem = "nosuch.invalid"
                                  tool.btRTT.PerformClick()
@@ -63,7 +65,7 @@ Public Class ToolsTests
                    Assert.Equal(12, lines.Count)
                    Assert.StartsWith("Testing MTU = 1510... ", lines(11))
                    Assert.Equal("Testing MTU = 1500... FRAGMENTED", failed(0))
-                   Assert.StartsWith("BEST MTU = ", failed.Last)
+                   Assert.Equal("BEST MTU not found.", failed.Last)
                End Sub)
     End Sub
 
@@ -117,6 +119,8 @@ Public Class ToolsTests
                    f.AudioEfectsToolStripMenuItem.Checked = True
                    Assert.Equal("Audio Notify is On", f.AudioEfectsToolStripMenuItem.Text)
                    f.RunWizardAtStartupToolStripMenuItem.Checked = True
+                   f.rbOptAuto.Checked = True
+                   f.rbOpt1.Checked = True
                    Dim reply As String = "No"
                    Dim answer = Function(box As Form)
                                     Dim button = Controls(box).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = reply)
@@ -132,6 +136,7 @@ Public Class ToolsTests
                    Answering(Sub() f.ExitToolStripMenuItem.PerformClick(), answer)
                    Assert.Equal(-1, Registry.GetValue(ProgramKey, "AudioEnabled", Nothing))
                    Assert.Equal(-1, Registry.GetValue(ProgramKey, "RunWizardAtStartUp", Nothing))
+                   Assert.Equal(1, Registry.GetValue(ProgramKey, "OptimizationMode", Nothing))
                    Assert.NotNull(Registry.GetValue(ProgramKey, "LastSetT", Nothing))
 
                    ' The next start runs the wizard once and comes back to the main window.

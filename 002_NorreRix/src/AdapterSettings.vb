@@ -59,7 +59,7 @@ Public Class AdapterSettings
     Public Sub Load_Descriptions()
         MTU.SetDescription(88, 1500, -1, "This parameter overrides the default Maximum Transmission Unit (MTU) for a network interface. The MTU is the maximum IP packet size, in bytes, that can be transmitted over the underlying network. For values larger than the default for the underlying network, the network default MTU is used. For values smaller than 88, the MTU of 88 is used.")
         TcpWindowSizeAdapter.SetDescription(2144, 65535, -1, "This parameter determines the maximum TCP receive window size of the computer. The receive window specifies the number of bytes a sender can transmit without receiving an acknowledgment. Generally, larger receive windows improve performance over high (delay * bandwidth) networks. For highest efficiency, the receive window must be an even multiple of the TCP Maximum Segment Size (MSS).")
-        NonBestEffortLimitAdapter.SetDescription(0, 1000, 0, "Percentage of bandwith reserved for QoS (Quality of Service).")
+        NonBestEffortLimitAdapter.SetDescription(0, 100, 0, "Percentage of bandwith reserved for QoS (Quality of Service).")
     End Sub
 
     Public Sub Load_Values(ByVal MTU As Double, ByVal TcpWindowSizeAdapter As Double, ByVal NonBestEffortLimitAdapter As Double)

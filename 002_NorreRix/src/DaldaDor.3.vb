@@ -110,7 +110,7 @@ Partial Public Class DaldaDor
             sr.Close()
 
         Catch ex As Exception
-
+            If sr IsNot Nothing Then sr.Close()
         End Try
     End Sub
 
@@ -406,6 +406,7 @@ Partial Public Class DaldaDor
             msg.btRegister.Visible = True
             Show_Settings_in_Report(msg, False)
             msg.ShowDialog()
+            msg.Dispose()
             Me.Refresh()
         Else
             PlaySound("optimized.wav")
@@ -417,6 +418,7 @@ Partial Public Class DaldaDor
             msg.btRegister.Visible = False
             Show_Settings_in_Report(msg, True)
             msg.ShowDialog()
+            msg.Dispose()
             Me.Refresh()
         End If
 

@@ -103,11 +103,11 @@ Partial Public Class DaldaDor
             customAdapterVar = currentAdapter.AdapterSettings.TcpWindowSizeAdapter.getValue
         End If
 
-        If (rwinGlobal >= 0 And rwinAdapter >= 0 And rwinAdapter < rwinGlobal) Then
+        If (rwinAdapter >= 0 And (rwinGlobal < 0 Or rwinAdapter < rwinGlobal)) Then
             rwinGlobal = rwinAdapter
         End If
 
-        If (customAdapterVar >= 0 And customAdapterVar < rwinGlobal) Then
+        If (customAdapterVar >= 0 And (rwinGlobal < 0 Or customAdapterVar < rwinGlobal)) Then
             rwinGlobal = customAdapterVar
         End If
 
@@ -544,10 +544,10 @@ Partial Public Class DaldaDor
             customAdapterVar = currentAdapter.AdapterSettings.TcpWindowSizeAdapter.getValue
         End If
 
-        If (rwinGlobal >= 0 And rwinAdapter >= 0 And rwinAdapter < rwinGlobal) Then
+        If (rwinAdapter >= 0 And (rwinGlobal < 0 Or rwinAdapter < rwinGlobal)) Then
             rwinGlobal = rwinAdapter
         End If
-        If (customAdapterVar >= 0 And customAdapterVar < rwinGlobal) Then
+        If (customAdapterVar >= 0 And (rwinGlobal < 0 Or customAdapterVar < rwinGlobal)) Then
             rwinGlobal = customAdapterVar
         End If
 

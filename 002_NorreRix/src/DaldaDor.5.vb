@@ -482,7 +482,8 @@ Partial Class DaldaDor
                 maximum = 500000
                 defaultVal = minimum
         End Select
-        If sender.Text.Length = 0 Then
+        ' Empty or non-numeric text gets the default back.
+        If Not IsNumeric(sender.Text) Then
             Dim msg As New MsgError("ERROR: Empty value!", ctrlType + "value cannot be empty. Please type a numeric value.")
             msg.ShowDialog()
             e.Cancel = True

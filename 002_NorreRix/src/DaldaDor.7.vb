@@ -217,6 +217,7 @@ Partial Public Class DaldaDor
                 Else
                     pc = New Diagnostics.PerformanceCounter("Network Interface", "Bytes Received/sec", nn)
                     v = pc.NextSample.RawValue
+                    pc.Dispose()
                     If v > v1 Then
                         v1 = v
                         value = nn

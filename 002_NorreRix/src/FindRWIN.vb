@@ -82,6 +82,8 @@ Public Class FindRWIN
                 End If
             Catch ex As Exception
                 Return "FRAGMENTED"
+            Finally
+                pingSender.Dispose()
             End Try
 
         Else
@@ -99,7 +101,7 @@ Public Class FindRWIN
         lstOutput.Items.Add("Received : " & wcstats.ReceivedPackets.ToString)
         lstOutput.Items.Add("Forwarded :" & wcstats.ReceivedPacketsForwarded.ToString)
         lstOutput.Items.Add("Delivered : " & wcstats.ReceivedPacketsDelivered.ToString)
-        lstOutput.Items.Add("Discarded :{0}" & wcstats.ReceivedPacketsDiscarded.ToString)
+        lstOutput.Items.Add("Discarded : " & wcstats.ReceivedPacketsDiscarded.ToString)
     End Sub
 
     Private Sub btFindMTU_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btRTT.Click
@@ -109,9 +111,11 @@ Public Class FindRWIN
         Dim counter As Integer = 0
         Dim step_progress As Integer = 2
         progress.Value = counter
+        ' An empty or non-numeric timeout falls back to PingHost's own default of 120 ms.
+        If Not IsNumeric(txtTimeout.Text) Then txtTimeout.Text = "120"
 
         ' Coarse pass that steps down by 10 bytes and stops at the first size that gets through.
-        ' If every size fails, lastMTU stays 0 and the fine pass probes payloads from 0 to 10.
+        ' If every size fails, lastMTU stays 0 and no best MTU is reported.
         For i = 1472 To 548 Step -10
             Dim sResult As String = ""
             sResult = PingHost(i, cbTestHost.SelectedItem.ToString, txtTimeout.Text)
@@ -137,6 +141,12 @@ Public Class FindRWIN
                 Exit For
             End If
         Next
+        If lastMTU = 0 Then
+            lstOutput.Items.Add("")
+            lstOutput.Items.Add("BEST MTU not found.")
+            lstOutput.SelectedIndex = lstOutput.Items.Count - 1
+            Exit Sub
+        End If
 
         ' Fine pass that climbs one byte at a time from the last size that passed. The first
         ' failure makes the size before it the best. If all eleven sizes pass, no best value is

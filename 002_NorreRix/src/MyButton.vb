@@ -127,25 +127,30 @@ Public Class MyButton
 
         ' The pressed look reverses the gradient.
         If isClicked Then
+            lgb.Dispose()
             lgb = New LinearGradientBrush(mRect, FillC2, FillC, 90)
         End If
+        Dim border As New Pen(BorderC)
+        Dim fore As New SolidBrush(Me.ForeColor)
+        Dim shadow As New SolidBrush(ShadowC)
 
         ' The hover border in ForeColor takes the place of the flash border, so flashing cannot be
         ' seen while the pointer is over the button.
         If isHover Then
             ' Width - 1 and Height - 1 keep the right and bottom pen edge inside the bitmap.
-            DrawRoundRect(g, New Pen(BorderC), lgb, 0, 0, _
+            DrawRoundRect(g, border, lgb, 0, 0, _
                 Me.Width - 1, Me.Height - 1, 8)
             Dim p As New Pen(Me.ForeColor)
             p.LineJoin = LineJoin.Round
             ' The inner border is inset 2 px on each side, running from 2 to Width - 3.
             DrawRoundRectBorder(g, p, 2, 2, _
                 Me.Width - 5, Me.Height - 5, 7)
+            p.Dispose()
         Else
-            DrawRoundRect(g, New Pen(BorderC), lgb, 0, 0, _
+            DrawRoundRect(g, border, lgb, 0, 0, _
                 Me.Width - 1, Me.Height - 1, 8)
             If Me.isFlashing And Me.drawFlash Then
-                DrawRoundRectBorder(g, New Pen(Color.White), 2, 2, _
+                DrawRoundRectBorder(g, Pens.White, 2, 2, _
                     Me.Width - 5, Me.Height - 5, 7)
             End If
         End If
@@ -157,16 +162,16 @@ Public Class MyButton
                 g.DrawImageUnscaled(Me.Image, 6, CInt((Me.Height - Me.Image.Height) / 2) + 1)
             End If
             g.DrawString(Me.Text, Me.Font, _
-                New SolidBrush(Me.ForeColor), mRectShadow, fdraw)
+                fore, mRectShadow, fdraw)
         Else
             If Not Me.Image Is Nothing Then
                 g.DrawImageUnscaled(Me.Image, 5, CInt((Me.Height - Me.Image.Height) / 2))
             End If
             ' The shadow goes first so the foreground text lands on top of it.
             g.DrawString(Me.Text, Me.Font, _
-                New SolidBrush(ShadowC), mRectShadow, fdraw)
+                shadow, mRectShadow, fdraw)
             g.DrawString(Me.Text, Me.Font, _
-                New SolidBrush(Me.ForeColor), mRect, fdraw)
+                fore, mRect, fdraw)
         End If
 
         e.Graphics.SmoothingMode = System.Drawing.Drawing2D.SmoothingMode.AntiAlias
@@ -176,6 +181,15 @@ Public Class MyButton
         Else
             e.Graphics.DrawImageUnscaled(gray(bmp), 0, 0)
         End If
+        ' gray returns bmp itself, so this one Dispose covers both branches.
+        g.Dispose()
+        bmp.Dispose()
+        sdb.Dispose()
+        lgb.Dispose()
+        lgbBright.Dispose()
+        border.Dispose()
+        fore.Dispose()
+        shadow.Dispose()
 
     End Sub
 

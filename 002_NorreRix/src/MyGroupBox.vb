@@ -75,14 +75,18 @@ Public Class MyGroupBox
         e.Graphics.SmoothingMode = SmoothingMode.AntiAlias
         Dim mRect As Rectangle = New Rectangle(0, 0, Me.Width - 1, TitleH)
         Dim lgb As LinearGradientBrush = New LinearGradientBrush(mRect, FillC, FillC2, 90)
-        DrawRoundRect(e.Graphics, New Pen(BorderC), lgb, 0, 0, _
+        Dim border As New Pen(BorderC)
+        DrawRoundRect(e.Graphics, border, lgb, 0, 0, _
             Me.Width - 1, TitleH, 8)
+        lgb.Dispose()
+        border.Dispose()
     End Sub
 
     ''' <summary>
     ''' The outline follows Width and Height, so any size change repaints the whole control.
     ''' </summary>
     Protected Overrides Sub OnResize(ByVal e As EventArgs)
+        MyBase.OnResize(e)
         Me.Invalidate()
     End Sub
 
@@ -115,8 +119,13 @@ Public Class MyGroupBox
         fdraw.LineAlignment = StringAlignment.Center
         ' The shadow sits 1 px right and down and is drawn first, so the foreground text lies on
         ' top.
-        g.DrawString(Me.Text, Me.Font, New SolidBrush(ShadowC), New RectangleF(X + 1, Y + 1, width, height - 2 * radius), fdraw)
-        g.DrawString(Me.Text, Me.Font, New SolidBrush(Me.ForeColor), New RectangleF(X, Y, width, height - 2 * radius), fdraw)
+        Dim shadow As New SolidBrush(ShadowC)
+        Dim fore As New SolidBrush(Me.ForeColor)
+        g.DrawString(Me.Text, Me.Font, shadow, New RectangleF(X + 1, Y + 1, width, height - 2 * radius), fdraw)
+        g.DrawString(Me.Text, Me.Font, fore, New RectangleF(X, Y, width, height - 2 * radius), fdraw)
+        shadow.Dispose()
+        fore.Dispose()
+        fdraw.Dispose()
 
     End Sub
 

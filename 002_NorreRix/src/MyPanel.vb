@@ -86,7 +86,10 @@ Public Class MyPanel
         ' An angle of 90 runs the gradient from FillC at the top to FillC2 at the bottom.
         Dim lgb As New LinearGradientBrush(mRect, FillC, FillC2, 90)
 
-        Call DrawRoundRect(e.Graphics, New Pen(BorderC), lgb, 0, 0, Me.Width - 1, TitleH, 8)
+        Dim border As New Pen(BorderC)
+        Call DrawRoundRect(e.Graphics, border, lgb, 0, 0, Me.Width - 1, TitleH, 8)
+        lgb.Dispose()
+        border.Dispose()
 
     End Sub
 
@@ -129,8 +132,13 @@ Public Class MyPanel
         format.LineAlignment = StringAlignment.Center
         ' The shadow is drawn first, one pixel right and down, so the ForeColor text drawn over it
         ' leaves a one-pixel shadow.
-        g.DrawString(Title, Font, New SolidBrush(ShadowC), New RectangleF(X + 1, Y + 1, width, height - 2 * radius), format)
-        g.DrawString(Title, Font, New SolidBrush(Me.ForeColor), New RectangleF(X, Y, width, height - 2 * radius), format)
+        Dim shadow As New SolidBrush(ShadowC)
+        Dim fore As New SolidBrush(Me.ForeColor)
+        g.DrawString(Title, Font, shadow, New RectangleF(X + 1, Y + 1, width, height - 2 * radius), format)
+        g.DrawString(Title, Font, fore, New RectangleF(X, Y, width, height - 2 * radius), format)
+        shadow.Dispose()
+        fore.Dispose()
+        format.Dispose()
 
     End Sub
 End Class

@@ -128,6 +128,7 @@ Public Class MySelector
         ' Checked reverses the selected gradient, uses a white border and swaps the text and
         ' shadow brushes.
         If Me.Checked Then
+            lgb.Dispose()
             lgb = New LinearGradientBrush(mRect, FillS2, FillS, 90)
             pen = New Pen(Color.White)
             bText = New SolidBrush(ShadowC)
@@ -138,8 +139,8 @@ Public Class MySelector
             bText = New SolidBrush(Me.ForeColor)
             ' Hover is assigned last, so a pressed button still under the pointer shows the
             ' brightened gradient, not the reversed one.
-            If isClicked Then lgb = New LinearGradientBrush(mRect, FillC2, FillC, 90)
-            If isHover Then lgb = lgbBright
+            If isClicked Then lgb.Dispose() : lgb = New LinearGradientBrush(mRect, FillC2, FillC, 90)
+            If isHover Then lgb.Dispose() : lgb = lgbBright
         End If
 
         'BUTTON
@@ -169,7 +170,24 @@ Public Class MySelector
         ' text completely.
         e.Graphics.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
         e.Graphics.DrawImageUnscaled(bmptmp, 0, 0)
+        gtmp.Dispose()
+        bmptmp.Dispose()
+        sdb.Dispose()
+        lgb.Dispose()
+        lgbBright.Dispose()
+        pen.Dispose()
+        bText.Dispose()
+        bTextShadow.Dispose()
 
+    End Sub
+
+    ''' <summary>
+    ''' The face and the text follow the size; the shadow text sits one pixel down and right.
+    ''' </summary>
+    Protected Overrides Sub OnResize(ByVal e As EventArgs)
+        MyBase.OnResize(e)
+        mRect = New Rectangle(0, 0, Me.Width, Me.Height)
+        mRectShadow = New Rectangle(1, 1, Me.Width, Me.Height)
     End Sub
 
     'OVERIDE MOUSE EVENT

@@ -74,14 +74,14 @@ Public Class RegSet
         GetValueFunction = -1
         Try
             If RootKey = "HKEY_LOCAL_MACHINE" Then
-                If My.Computer.Registry.LocalMachine.OpenSubKey(Path, False) Is Nothing Then
+                If Not KeyExists(My.Computer.Registry.LocalMachine) Then
                     GetValueFunction = -2
                 Else
                     GetValueFunction = CType((My.Computer.Registry.GetValue(RootKey & "\" & Path, Name, (-1))), Double)
                 End If
             End If
             If RootKey = "HKEY_CURRENT_USER" Then
-                If My.Computer.Registry.CurrentUser.OpenSubKey(Path, False) Is Nothing Then
+                If Not KeyExists(My.Computer.Registry.CurrentUser) Then
                     GetValueFunction = -2
                 Else
                     GetValueFunction = CType((My.Computer.Registry.GetValue(RootKey & "\" & Path, Name, (-1))), Double)
@@ -101,14 +101,14 @@ Public Class RegSet
         Dim ob As New Object
         GetValueDefaultFunction = ob
         If RootKey = "HKEY_LOCAL_MACHINE" Then
-            If My.Computer.Registry.LocalMachine.OpenSubKey(Path, False) Is Nothing Then
+            If Not KeyExists(My.Computer.Registry.LocalMachine) Then
                 GetValueDefaultFunction = -2
             Else
                 GetValueDefaultFunction = My.Computer.Registry.GetValue(RootKey & "\" & Path, "", (-1))
             End If
         End If
         If RootKey = "HKEY_CURRENT_USER" Then
-            If My.Computer.Registry.CurrentUser.OpenSubKey(Path, False) Is Nothing Then
+            If Not KeyExists(My.Computer.Registry.CurrentUser) Then
                 GetValueDefaultFunction = -2
             Else
                 GetValueDefaultFunction = My.Computer.Registry.GetValue(RootKey & "\" & Path, "", (-1))
@@ -129,19 +129,21 @@ Public Class RegSet
             If RootKey = "HKEY_CURRENT_USER" Then reg = Registry.CurrentUser
             Select Case Value
                 Case -2
-                    ' OpenSubKey gives Nothing when the key is missing (Mono's Registry.GetValue
-                    ' returns the default there, where Windows' returns Nothing).
-                    If (reg.OpenSubKey(Path, False) IsNot Nothing) Then
+                    ' KeyExists opens the key itself (Mono's Registry.GetValue returns the default
+                    ' for a missing key, where Windows' returns Nothing).
+                    If KeyExists(reg) Then
                         reg.DeleteSubKeyTree(Path)
                     End If
                 Case -1
                     If NickName = "LAN Browsing" Then
-                        If (reg.OpenSubKey(Path, False) IsNot Nothing) Then
+                        If KeyExists(reg) Then
                             reg.DeleteSubKeyTree(Path)
                         End If
                     Else
-                        If (reg.OpenSubKey(Path, False) IsNot Nothing) Then
-                            reg.OpenSubKey(Path, True).DeleteValue(Name, False)
+                        If KeyExists(reg) Then
+                            Dim key As RegistryKey = reg.OpenSubKey(Path, True)
+                            key.DeleteValue(Name, False)
+                            key.Close()
                         End If
                     End If
 
@@ -155,6 +157,16 @@ Public Class RegSet
             MsgBox(ex3.ToString, MsgBoxStyle.Critical)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Tells whether Path exists under root, closing the key it opens to find out.
+    ''' </summary>
+    Private Function KeyExists(ByVal root As RegistryKey) As Boolean
+        Dim key As RegistryKey = root.OpenSubKey(Path, False)
+        If key Is Nothing Then Return False
+        key.Close()
+        Return True
+    End Function
 
     ''' <summary>
     ''' Changes only the cached value. The registry is untouched until SaveValue.

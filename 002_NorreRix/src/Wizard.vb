@@ -202,7 +202,7 @@ Public Class Wizard
                     "If not sure, select All Adapters. Click Next to continue."
                 If rb1.Checked Then
                     'Dial-up
-                    If cbAdapters.Items.Count > 2 Or cbAdapters.Items.Count = 0 Then
+                    If Not cbAdapters.Items.Contains("Dial-Up Adapter") Then
                         cbAdapters.Items.Clear()
                         cbAdapters.Items.Add("All Adapters")
                         cbAdapters.Items.Add("Dial-Up Adapter")

@@ -64,8 +64,9 @@ Public Class scGraph
         g.DrawRectangle(penB, New Rectangle(1, 1, w - 1, h - 1))
 
         ' Grid spacing comes from the height: 150 high gives (150-10)/10 = 14 pixels between lines
-        ' in both directions.
-        sx = (Me.Height - 10) / 10
+        ' in both directions. Below 16 pixels high the spacing would round to 0 or less, so it
+        ' stays at 1.
+        sx = Math.Max((Me.Height - 10) / 10, 1)
         penB.Width = 1
         For x = 0 To Me.Width Step sx
             If x > 0 And x < Me.Width Then
@@ -78,6 +79,8 @@ Public Class scGraph
                 g.DrawLine(penB, 2, y, w, y)
             End If
         Next
+        lgb.Dispose()
+        penB.Dispose()
     End Sub
 
     Public Sub DrawValues(ByRef g As Drawing.Graphics)
@@ -89,9 +92,9 @@ Public Class scGraph
         Dim hh As Integer = Me.Height - 10
         Dim x As Integer
         Dim w As Integer = Me.Width - 1
-        ' VB's / yields a Double that is rounded into the Integer: width 215 gives 214/31 = 6.9,
-        ' so bars are 7 pixels apart.
-        Dim step_x As Integer = w / DataVal.Length
+        ' Integer division rounds down, so all 31 bars fit: width 215 gives 214 \ 31 = 6, and the
+        ' newest bar covers pixels 183 to 187.
+        Dim step_x As Integer = w \ DataVal.Length
 
         For n As Integer = 0 To DataVal.Length - 1
             x = 3 + n * step_x
@@ -108,11 +111,15 @@ Public Class scGraph
         myTitle = GraphTitle & " " & maxVal.ToString & " KiB/s"
         ' The shadow is drawn one pixel down and right before the foreground text, so the text
         ' sits on top.
-        g.DrawString(myTitle, Me.Font, New SolidBrush(ShadowC), 3, 3)
-        g.DrawString(txtH, Me.Font, New SolidBrush(ShadowC), Me.Width - tw - 2 + 1, 3)
+        Dim shadow As New SolidBrush(ShadowC)
+        Dim fore As New SolidBrush(Me.ForeColor)
+        g.DrawString(myTitle, Me.Font, shadow, 3, 3)
+        g.DrawString(txtH, Me.Font, shadow, Me.Width - tw - 2 + 1, 3)
 
-        g.DrawString(myTitle, Me.Font, New SolidBrush(Me.ForeColor), 2, 2)
-        g.DrawString(txtH, Me.Font, New SolidBrush(Me.ForeColor), Me.Width - tw - 2, 2)
+        g.DrawString(myTitle, Me.Font, fore, 2, 2)
+        g.DrawString(txtH, Me.Font, fore, Me.Width - tw - 2, 2)
+        shadow.Dispose()
+        fore.Dispose()
 
     End Sub
     Private Function GetStringPath _
