@@ -140,8 +140,8 @@ Public Class RegSet
                             reg.DeleteSubKeyTree(Path)
                         End If
                     Else
-                        If KeyExists(reg) Then
-                            Dim key As RegistryKey = reg.OpenSubKey(Path, True)
+                        Dim key As RegistryKey = reg.OpenSubKey(Path, True)
+                        If key IsNot Nothing Then
                             key.DeleteValue(Name, False)
                             key.Close()
                         End If
