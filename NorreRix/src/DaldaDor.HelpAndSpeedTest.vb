@@ -71,7 +71,7 @@ Partial Public Class DaldaDor
     Private Sub CheckForToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForToolStripMenuItem.Click
         System.Diagnostics.Process.Start("http://www.vendor.example/download.htm")
     End Sub
-    Private Sub DaldaDorHomePageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PurchaseActivationKeyToolStripMenuItem.Click
+    Private Sub PurchaseActivationKeyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PurchaseActivationKeyToolStripMenuItem.Click
         System.Diagnostics.Process.Start(OrderURL)
     End Sub
     Private Sub ActivateFullVersionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActivateFullVersionToolStripMenuItem.Click
@@ -248,9 +248,9 @@ Partial Public Class DaldaDor
             lbDLSpeedMax.Text = ScGraph1.MaxValue.ToString() & " KiB/s"
             lbDLSpeedDuration.Text = String.Format("{0:0.00} sec", td.TotalSeconds)
         Else
-            Dim asku As New MsgInfo("Start a download now, then click OK.", "Please start downloading a large file using your browser, ftp client or other internet utility. This download activity will be monitored and used as calculation base for this test.")
-            asku.CenterMe()
-            asku.ShowDialog()
+            Dim msg As New MsgInfo("Start a download now, then click OK.", "Please start downloading a large file using your browser, ftp client or other internet utility. This download activity will be monitored and used as calculation base for this test.")
+            msg.CenterMe()
+            msg.ShowDialog()
 
 
             lbDLSpeedAverage.Text = "0 KiB/s"

@@ -21,7 +21,7 @@ Partial Public Class DaldaDor
     ''' The optimised set for the chosen connection type and PPPoE box.
     ''' </summary>
     Private Function S_Optimize(ByVal OptimizationMode As Integer) As GlobalSettings
-        Return Verify_Optimization(OptimizationMode, cbConnection.SelectedIndex, ckPPPoE.Checked)
+        Return Compute_Optimization(OptimizationMode, cbConnection.SelectedIndex, ckPPPoE.Checked)
     End Function
 
     ''' <summary>
@@ -39,7 +39,7 @@ Partial Public Class DaldaDor
     ''' Builds the settings for one connection type, optimization mode and PPPoE flag from fixed
     ''' tables. MTU sets MSS, and MSS times a per-mode segment count sets the window size.
     ''' </summary>
-    Private Function Verify_Optimization(ByVal OptimizationMode As Integer, ByVal ConnectionType As Integer, ByVal PPPoE As Boolean) As GlobalSettings
+    Private Function Compute_Optimization(ByVal OptimizationMode As Integer, ByVal ConnectionType As Integer, ByVal PPPoE As Boolean) As GlobalSettings
         Dim MTU As Double
         Dim MSS As Double
         Dim TcpWindowSize As Double

@@ -183,7 +183,7 @@ Public Class FindRWIN
         Me.Close()
     End Sub
 
-    Private Sub FindMTU_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FindRWIN_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The list is drop-down only, so selecting the first host here keeps SelectedItem set
         ' before any ping runs.
         cbTestHost.SelectedIndex = 0

@@ -19,14 +19,14 @@ Public Class MsgInfo
     End Sub
 
     Public Sub CenterMe()
-        Dim wffx As Integer
-        Dim wffy As Integer
+        Dim wDif As Integer
+        Dim hDif As Integer
         ' Spare width and height are halved to center this dialog on DaldaDor. The / gives a
         ' Double that is rounded back to Integer: 500 minus 354 leaves 146, so the offset is 73. A
         ' negative spare value puts the dialog left of or above DaldaDor.
-        wffx = DaldaDor.Width - Me.Width
-        wffy = DaldaDor.Height - Me.Height
-        Me.Location = New Point((DaldaDor.Left + (wffx / 2)), (DaldaDor.Top + (wffy / 2)))
+        wDif = DaldaDor.Width - Me.Width
+        hDif = DaldaDor.Height - Me.Height
+        Me.Location = New Point((DaldaDor.Left + (wDif / 2)), (DaldaDor.Top + (hDif / 2)))
     End Sub
 #End Region
 

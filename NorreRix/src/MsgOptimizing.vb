@@ -28,24 +28,24 @@ Public Class MsgOptimizing
     End Sub
 
     Public Sub MoveIn()
-        Dim wffx As Integer
-        Dim wffy As Integer
+        Dim wDif As Integer
+        Dim hDif As Integer
         Dim Counter As Integer
-        wffx = DaldaDor.Width - Me.Width
-        wffy = DaldaDor.Height - Me.Height
+        wDif = DaldaDor.Width - Me.Width
+        hDif = DaldaDor.Height - Me.Height
         ' Slides in from just off the left edge toward the position CenterMe uses. The 15-pixel
         ' steps can stop up to 14 pixels short.
-        For Counter = (0 - Me.Width) To (DaldaDor.Left + (wffx / 2)) Step 15
-            Me.Location = New Point(Counter, (DaldaDor.Top + (wffy / 2)))
+        For Counter = (0 - Me.Width) To (DaldaDor.Left + (wDif / 2)) Step 15
+            Me.Location = New Point(Counter, (DaldaDor.Top + (hDif / 2)))
         Next
     End Sub
 
     Public Sub CenterMe()
-        Dim wffx As Integer
-        Dim wffy As Integer
-        wffx = DaldaDor.Width - Me.Width
-        wffy = DaldaDor.Height - Me.Height
-        Me.Location = New Point((DaldaDor.Left + (wffx / 2)), (DaldaDor.Top + (wffy / 2)))
+        Dim wDif As Integer
+        Dim hDif As Integer
+        wDif = DaldaDor.Width - Me.Width
+        hDif = DaldaDor.Height - Me.Height
+        Me.Location = New Point((DaldaDor.Left + (wDif / 2)), (DaldaDor.Top + (hDif / 2)))
     End Sub
 
     Public Sub FadeOut()

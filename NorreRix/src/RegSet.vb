@@ -153,8 +153,8 @@ Public Class RegSet
                     End If
             End Select
 
-        Catch ex3 As Exception
-            MsgBox(ex3.ToString, MsgBoxStyle.Critical)
+        Catch ex As Exception
+            MsgBox(ex.ToString, MsgBoxStyle.Critical)
         End Try
     End Sub
 

@@ -8,7 +8,7 @@ Public Class Wizard
         Me.Close()
     End Sub
 
-    Private Sub Wizard1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Wizard_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Only Finish on the last screen sets WizardFinished. Cancel and the title-bar close both
         ' leave it False, so nothing is copied to the main screen.
         If WizardFinished = False Then Exit Sub
@@ -167,7 +167,7 @@ Public Class Wizard
         DaldaDor.btOptimize.Flashing = True
     End Sub
 
-    Private Sub Wizard1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Wizard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Screen = 1
         Call ShowScreen(Screen)
     End Sub
