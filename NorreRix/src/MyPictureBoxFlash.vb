@@ -17,7 +17,7 @@ Public Class MyPictureBoxFlash
 
     Public Sub New()
         timerFlash = New Timer
-        timerFlash.Interval = 100
+        timerFlash.Interval = interval
         timerFlash.Enabled = False
         AddHandler timerFlash.Tick, AddressOf OnTimer
     End Sub

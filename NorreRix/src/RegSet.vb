@@ -98,8 +98,7 @@ Public Class RegSet
     ''' the default is unset. Registry exceptions are not caught here.
     ''' </summary>
     Public Function GetValueDefaultFunction()
-        Dim ob As New Object
-        GetValueDefaultFunction = ob
+        GetValueDefaultFunction = New Object
         If RootKey = "HKEY_LOCAL_MACHINE" Then
             If Not KeyExists(My.Computer.Registry.LocalMachine) Then
                 GetValueDefaultFunction = -2

@@ -156,8 +156,6 @@ Public Class scGraph
         ShadowC = Color.Black
         GridC = Color.Silver
 
-        Dim rdm As New Random
-
         For n As Integer = 0 To DataVal.Length - 1
             DataVal(n) = 0
             If DataVal(n) > maxVal Then
